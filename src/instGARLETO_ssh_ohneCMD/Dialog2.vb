@@ -44,7 +44,7 @@ Public Class Dialog2
         Dim dateiname, pfad As String
         If Form1.err = False Then
             ' The cipher input is the IP, SSL port, PHP file name and SSH port, in that order.
-            Form1.cripher = verschluesseln(tbIp.Text & "" & tbSSLPort.Text & "" & tbPHPDateiName.Text & "" & tbSshPort.Text)
+            Form1.cripher = a.CryptHelper.Encrypt(tbIp.Text & "" & tbSSLPort.Text & "" & tbPHPDateiName.Text & "" & tbSshPort.Text)
             Form1.Visible = True
             Me.Refresh()
         Else
