@@ -23,6 +23,12 @@ Public Class Dialog2Tests
         dialog.felder_prüfung()
         Assert.True(dialog.OK_Button.Enabled)
 
+        ' CInt in the OK handler needs a number, so a word in the SSH port keeps OK disabled.
+        dialog.tbSshPort.Text = "zwo"
+        Assert.False(dialog.OK_Button.Enabled)
+        dialog.tbSshPort.Text = "22"
+        Assert.True(dialog.OK_Button.Enabled)
+
         dialog.tbLand.Text = ""
         Assert.False(dialog.OK_Button.Enabled)
 
@@ -36,6 +42,19 @@ Public Class Dialog2Tests
 
         dialog.tbStadt.Text = ""
         Assert.False(dialog.OK_Button.Enabled)
+    End Sub
+
+    <Fact>
+    Public Sub Knoepfe_LiegenGanzImSichtbarenTeilDesDialogs()
+        For Each knopf As Button In {dialog.OK_Button, dialog.Cancel_Button, dialog.cmdPrüfen,
+                                     dialog.cmdGarletoSqlPw, dialog.cmdGarletoUserPw, dialog.cmdMySqlRootPw}
+            Dim flaeche As Rectangle = knopf.RectangleToScreen(knopf.ClientRectangle)
+            Dim behaelter As Control = knopf.Parent
+            Do While behaelter IsNot Nothing
+                Assert.True(behaelter.RectangleToScreen(behaelter.ClientRectangle).Contains(flaeche), knopf.Name)
+                behaelter = behaelter.Parent
+            Loop
+        Next
     End Sub
 
     <Fact>

@@ -13,7 +13,7 @@ Public Class ProgrammTests
     End Sub
 
     <Fact>
-    Public Sub Hinweis_StehtNebenForm1_UndSchliesstSichNachLoadD2()
+    Public Sub Hinweis_StehtNebenForm1_UndBleibtNachLoadD2Offen()
         My.MyProject.Forms.Form1.Location = New Point(40, 30)
         My.MyProject.Forms.zwianz = Nothing
         Dim hinweis As zwianz = My.MyProject.Forms.zwianz
@@ -26,7 +26,10 @@ Public Class ProgrammTests
         For i As Integer = 1 To 20
             Application.DoEvents()
         Next
-        Assert.True(hinweis.IsDisposed)
+        Assert.False(hinweis.IsDisposed)
+        Assert.True(hinweis.Visible)
+        Assert.Equal("Hinweis 2", hinweis.lbzwianz.Text)
+        hinweis.Close()
     End Sub
 
     <Fact>

@@ -93,7 +93,7 @@ Partial Class Dialog2
         Me.TableLayoutPanel1.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 50.0!))
         Me.TableLayoutPanel1.Controls.Add(Me.OK_Button, 0, 0)
         Me.TableLayoutPanel1.Controls.Add(Me.Cancel_Button, 1, 0)
-        Me.TableLayoutPanel1.Location = New System.Drawing.Point(1391, 679)
+        Me.TableLayoutPanel1.Location = New System.Drawing.Point(1391, 571)
         Me.TableLayoutPanel1.Name = "TableLayoutPanel1"
         Me.TableLayoutPanel1.RowCount = 1
         Me.TableLayoutPanel1.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Percent, 50.0!))
@@ -238,7 +238,7 @@ Partial Class Dialog2
         'cmdMySqlRootPw
         '
         Me.cmdMySqlRootPw.BackColor = System.Drawing.SystemColors.Control
-        Me.cmdMySqlRootPw.Location = New System.Drawing.Point(829, 450)
+        Me.cmdMySqlRootPw.Location = New System.Drawing.Point(405, 44)
         Me.cmdMySqlRootPw.Name = "cmdMySqlRootPw"
         Me.cmdMySqlRootPw.Size = New System.Drawing.Size(132, 23)
         Me.cmdMySqlRootPw.TabIndex = 24
@@ -249,7 +249,7 @@ Partial Class Dialog2
         'cmdGarletoUserPw
         '
         Me.cmdGarletoUserPw.BackColor = System.Drawing.SystemColors.Control
-        Me.cmdGarletoUserPw.Location = New System.Drawing.Point(829, 480)
+        Me.cmdGarletoUserPw.Location = New System.Drawing.Point(405, 70)
         Me.cmdGarletoUserPw.Name = "cmdGarletoUserPw"
         Me.cmdGarletoUserPw.Size = New System.Drawing.Size(132, 23)
         Me.cmdGarletoUserPw.TabIndex = 26
@@ -260,7 +260,7 @@ Partial Class Dialog2
         'cmdGarletoSqlPw
         '
         Me.cmdGarletoSqlPw.BackColor = System.Drawing.SystemColors.Control
-        Me.cmdGarletoSqlPw.Location = New System.Drawing.Point(829, 510)
+        Me.cmdGarletoSqlPw.Location = New System.Drawing.Point(405, 18)
         Me.cmdGarletoSqlPw.Name = "cmdGarletoSqlPw"
         Me.cmdGarletoSqlPw.Size = New System.Drawing.Size(132, 23)
         Me.cmdGarletoSqlPw.TabIndex = 27
@@ -449,7 +449,7 @@ Partial Class Dialog2
         '
         Me.cmdPrüfen.Font = New System.Drawing.Font("", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.cmdPrüfen.ForeColor = System.Drawing.Color.Red
-        Me.cmdPrüfen.Location = New System.Drawing.Point(829, 541)
+        Me.cmdPrüfen.Location = New System.Drawing.Point(619, 97)
         Me.cmdPrüfen.Name = "cmdPrüfen"
         Me.cmdPrüfen.Size = New System.Drawing.Size(132, 23)
         Me.cmdPrüfen.TabIndex = 28

@@ -28,8 +28,7 @@ Public Class Dialog2
         Form1.bn = tbBn.Text
         Form1.pw = tbPw.Text
         Form1.ip = tbIp.Text
-        ' felder_prüfung only checks that the SSH port is non-empty, so a non-numeric entry makes
-        ' CInt throw here.
+        ' felder_prüfung enables OK only for a numeric SSH port, so CInt can convert it here.
         Form1.port = CInt(tbSshPort.Text)
         Form1.ToggleEditor.Visible = False
         Form1.BatchBuildTextFile.Visible = False
@@ -283,8 +282,9 @@ Public Class Dialog2
     End Sub
 
     ''' <summary>
-    ''' OK is enabled only when every required field is non-empty and cmdPrüfen no longer shows
-    ''' "Open Webserver", that is, after the web check passed. The return value is always True.
+    ''' OK is enabled only when every required field is non-empty, the SSH port is a number, and
+    ''' cmdPrüfen no longer shows "Open Webserver", that is, after the web check passed. The return
+    ''' value is always True.
     ''' </summary>
     Public Function felder_prüfung() As Boolean
         Dim felder_leer As Boolean
@@ -299,7 +299,7 @@ Public Class Dialog2
                     Or tbGarletoUserPw.Text = "" _
                     Or ComboBox1.Text = "" _
                     Or tbMySqlRootPw.Text = "" _
-                    Or tbSshPort.Text = "" _
+                    Or Not IsNumeric(tbSshPort.Text) _
                     Or tbPw.Text = "" _
                     Or tbStadt.Text = "" _
                     Or cmdPrüfen.Text = "Open Webserver"
@@ -317,7 +317,7 @@ Public Class Dialog2
                     Or tbGarletoUserPw.Text = "" _
                     Or tbLand.Text = "" _
                     Or tbMySqlRootPw.Text = "" _
-                    Or tbSshPort.Text = "" _
+                    Or Not IsNumeric(tbSshPort.Text) _
                     Or tbPw.Text = "" _
                     Or tbStadt.Text = "" _
                     Or cmdPrüfen.Text = "Open Webserver"

@@ -37,13 +37,13 @@ Public Class zwianz
     End Sub
 
     ''' <summary>
-    ''' Closing here means a notice set up by zwianz_load_d2 disappears right after it appears.
+    ''' Both notices stay open once shown, the one set up by zwianz_load_d2 as well.
     ''' </summary>
     Private Sub zwianz_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
 
         If errorbol Then
 
-            Me.Close()
+            Me.Refresh()
         End If
 
         If form1bol Then
