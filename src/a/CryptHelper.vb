@@ -2,11 +2,9 @@ Namespace a
 Module CryptHelper
 
     Public Function Encrypt(ByVal text As String) As String
-        Dim plainText As String = text
-
         ' A new cipher is built on each call, always with the key from GetKey.
         Dim crypt As New TripleDesCrypt(TripleDesCrypt.GetKey())
-        Return crypt.EncryptData(plainText)
+        Return crypt.EncryptData(text)
 
     End Function
 

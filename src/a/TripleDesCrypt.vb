@@ -26,25 +26,25 @@ Class TripleDesCrypt
     End Function
 
     Public Function EncryptData(ByVal plainText As String) As String
-        Dim forward As CryptoStream
+        Dim encStream As CryptoStream
         ' Text becomes UTF-16 bytes, which DecryptData decodes with the same encoding.
-        Dim rgbKey As Byte() = Encoding.Unicode.GetBytes(plainText)
+        Dim plainBytes As Byte() = Encoding.Unicode.GetBytes(plainText)
         Dim stream As New MemoryStream
-        forward = New CryptoStream(stream, tripleDes.CreateEncryptor(), CryptoStreamMode.Write)
-        forward.Write(rgbKey, 0, rgbKey.Length)
+        encStream = New CryptoStream(stream, tripleDes.CreateEncryptor(), CryptoStreamMode.Write)
+        encStream.Write(plainBytes, 0, plainBytes.Length)
         ' Writes the padded last block; the output would be incomplete without it.
-        forward.FlushFinalBlock()
+        encStream.FlushFinalBlock()
         Return Convert.ToBase64String(stream.ToArray())
     End Function
 
     Public Function DecryptData(ByVal encryptedText As String) As String
 
-        Dim forward As CryptoStream
-        Dim rgbkey As Byte() = Convert.FromBase64String(encryptedText)
+        Dim decStream As CryptoStream
+        Dim encryptedBytes As Byte() = Convert.FromBase64String(encryptedText)
         Dim memorystream As New MemoryStream
-        forward = New CryptoStream(memorystream, tripleDes.CreateDecryptor(), CryptoStreamMode.Write)
-        forward.Write(rgbkey, 0, rgbkey.Length)
-        forward.FlushFinalBlock()
+        decStream = New CryptoStream(memorystream, tripleDes.CreateDecryptor(), CryptoStreamMode.Write)
+        decStream.Write(encryptedBytes, 0, encryptedBytes.Length)
+        decStream.FlushFinalBlock()
         Return Encoding.Unicode.GetString(memorystream.ToArray())
     End Function
 
