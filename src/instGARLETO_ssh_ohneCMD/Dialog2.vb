@@ -36,7 +36,7 @@ Public Class Dialog2
         ' The order is: build cfg_string, write it to disk, then upload the file from the
         ' application directory.
         cfg_erstellen()
-        Dim ret_msgbox As MsgBoxResult = MsgBox("", MsgBoxStyle.Information)
+        MsgBox("", MsgBoxStyle.Information)
         SaveCFGFile(cfg_string)
         cfg_hochladen()
         Form1.Refresh()
@@ -137,7 +137,7 @@ Public Class Dialog2
         If Directory.Exists(pfad) Then
             File.WriteAllText(pfad & dateiname, DateiInhalt)
         Else
-            Dim verzeichnis As DirectoryInfo = Directory.CreateDirectory(pfad)
+            Directory.CreateDirectory(pfad)
             File.WriteAllText(pfad & dateiname, DateiInhalt)
         End If
     End Sub
@@ -236,7 +236,7 @@ Public Class Dialog2
     End Sub
 
     Private Sub tbBundesland_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tbBundesland.TextChanged
-        Dim shown_string As Boolean = felder_prüfung()
+        felder_prüfung()
     End Sub
 
     Private Sub tbStadt_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tbStadt.Click
@@ -255,7 +255,7 @@ Public Class Dialog2
     End Sub
 
     Private Sub tbStadt_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tbStadt.TextChanged
-        Dim shown_string As Boolean = felder_prüfung()
+        felder_prüfung()
     End Sub
 
     Private Sub tbEmailAdresse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tbEmailAdresse.Click
@@ -276,7 +276,7 @@ Public Class Dialog2
         ' Setting Text inside this handler raises TextChanged again before felder_prüfung runs.
         If tbEmailAdresse.Text.Contains("") Or tbEmailAdresse.Text.Contains("") Then
             tbEmailAdresse.Text = ""
-            Dim ret_dialog As DialogResult = MessageBox.Show("")
+            MessageBox.Show("")
         End If
         felder_prüfung()
     End Sub
@@ -342,7 +342,7 @@ Public Class Dialog2
     End Sub
 
     Private Sub tbBn_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tbBn.TextChanged
-        Dim shown_string As Boolean = felder_prüfung()
+        felder_prüfung()
     End Sub
 
     Private Sub tbPw_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tbPw.Click
@@ -358,7 +358,7 @@ Public Class Dialog2
     End Sub
 
     Private Sub tbPw_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tbPw.TextChanged
-        Dim shown_string As Boolean = felder_prüfung()
+        felder_prüfung()
     End Sub
 
     Private Sub tbIp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tbIp.Click
@@ -378,7 +378,7 @@ Public Class Dialog2
                 Or _ip_address.ToString.StartsWith("") Or _ip_address.ToString.StartsWith("") Or _ip_address.ToString.StartsWith("") _
                 Or _ip_address.ToString.StartsWith("") Or _ip_address.ToString.StartsWith("") Or _ip_address.ToString.StartsWith("") _
                 Or _ip_address.ToString.StartsWith("") Or _ip_address.ToString.StartsWith("") Or _ip_address.ToString.StartsWith("") Then
-                Dim ret_msgbox As MsgBoxResult = MsgBox("", MsgBoxStyle.YesNo)
+                MsgBox("", MsgBoxStyle.YesNo)
             End If
         Else
             MessageBox.Show("")
@@ -389,7 +389,7 @@ Public Class Dialog2
     End Sub
 
     Private Sub tbIp_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tbIp.TextChanged
-        Dim shown_string As Boolean = felder_prüfung()
+        felder_prüfung()
     End Sub
 
     Private Sub tbSshPort_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tbSshPort.Click
@@ -399,12 +399,12 @@ Public Class Dialog2
     End Sub
 
     Private Sub tbSshPort_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tbSshPort.TextChanged
-        Dim shown_string As Boolean = felder_prüfung()
+        felder_prüfung()
 
         ' The same rule is applied from the SSH side: on a clash the SSL port is cleared, reopened
         ' and marked red.
         If tbSshPort.Text = tbSSLPort.Text Then
-            Dim ret_msgbox As MsgBoxResult = MsgBox("", MsgBoxStyle.YesNo)
+            MsgBox("", MsgBoxStyle.YesNo)
             tbSSLPort.Text = ""
             tbSSLPort.Enabled = True
             tbSSLPort.BackColor = Color.Red
@@ -413,7 +413,7 @@ Public Class Dialog2
     End Sub
 
     Private Sub tbLand_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tbLand.TextChanged
-        Dim shown_string As Boolean = felder_prüfung()
+        felder_prüfung()
     End Sub
 
     Private Sub tbGarletoSqlPw_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tbGarletoSqlPw.Click
@@ -433,7 +433,7 @@ Public Class Dialog2
     End Sub
 
     Private Sub tbGarletoUserPw_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tbGarletoUserPw.TextChanged
-        Dim shown_string As Boolean = felder_prüfung()
+        felder_prüfung()
     End Sub
 
     Private Sub tbMySqlRootPw_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tbMySqlRootPw.Click
@@ -443,7 +443,7 @@ Public Class Dialog2
     End Sub
 
     Private Sub tbMySqlRootPw_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tbMySqlRootPw.TextChanged
-        Dim shown_string As Boolean = felder_prüfung()
+        felder_prüfung()
     End Sub
 
     Private Sub tbSSLPort_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tbSSLPort.DoubleClick
@@ -531,7 +531,7 @@ Public Class Dialog2
     End Function
 
     Private Sub tbSSLPort_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tbSSLPort.TextChanged
-        Dim shown_string As Boolean = felder_prüfung()
+        felder_prüfung()
 
     End Sub
 
@@ -745,7 +745,7 @@ Public Class Dialog2
         End If
 
         ' This runs on every path, so the OK button follows the caption change immediately.
-        Dim shown_string As Boolean = felder_prüfung()
+        felder_prüfung()
 
     End Sub
 
@@ -791,7 +791,7 @@ Public Class Dialog2
         If list_of_all_websites.Items.Contains(found_to_sekect) Then
             ComboBox1.Text = found_to_sekect
         Else
-            Dim ret_msgbox As MsgBoxResult = MsgBox("This instancename is already taken. But the instance ID not! Please chose another Instance!", MsgBoxStyle.YesNo)
+            MsgBox("This instancename is already taken. But the instance ID not! Please chose another Instance!", MsgBoxStyle.YesNo)
             ComboBox1.Text = ""
         End If
     End Sub
