@@ -497,10 +497,10 @@ Public Class Dialog2
     End Sub
 
     Private Sub tbPHPDateiName_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tbPHPDateiName.DoubleClick
-        Dim our_text As String
-        our_text = datei_php()
-        our_text = our_text & ""
-        tbPHPDateiName.Text = our_text
+        Dim datei_name As String
+        datei_name = datei_php()
+        datei_name = datei_name & ""
+        tbPHPDateiName.Text = datei_name
         tbPHPDateiName.BackColor = Color.White
 
         ' A generated name is locked until cmdPrüfen unlocks the web fields again.
@@ -516,18 +516,18 @@ Public Class Dialog2
 
     ''' <summary>
     ''' Cuts the string at the first character of the match and keeps that character, because Mid
-    ''' takes 1 to ok. Being ByRef, it also changes the caller's variable.
+    ''' takes 1 to position. Being ByRef, it also changes the caller's variable.
     ''' </summary>
-    Public Function PHP_weg(ByRef some_string As String) As String
+    Public Function PHP_weg(ByRef datei_name As String) As String
         'php-file besteht oder  php-verzeichnis besteht
-        If some_string.Contains("") Or some_string.Contains("") Then
-            Dim ok As Integer = 0
+        If datei_name.Contains("") Or datei_name.Contains("") Then
+            Dim position As Integer = 0
 
-            ok = InStr(some_string, "")
-            some_string = Mid(some_string, 1, ok)
+            position = InStr(datei_name, "")
+            datei_name = Mid(datei_name, 1, position)
 
         End If
-        PHP_weg = some_string
+        PHP_weg = datei_name
     End Function
 
     Private Sub tbSSLPort_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tbSSLPort.TextChanged
@@ -540,12 +540,12 @@ Public Class Dialog2
     ''' failure adds to the returned message instead.
     ''' </summary>
     Public Function SSL_abfrage() As String
-        Dim return_to_lot As String = ""
+        Dim meldung As String = ""
         Dim zahl As Integer
 
         If tbSSLPort.Text = "" Then
             tbSSLPort.Text = ""
-            return_to_lot = return_to_lot & ""
+            meldung = meldung & ""
 
         ElseIf tbSSLPort.TextLength < 6 And tbSSLPort.TextLength > 0 Then
             Try
@@ -555,11 +555,11 @@ Public Class Dialog2
                 tbSSLPort.Enabled = False
 
             Catch ex As Exception
-                return_to_lot = return_to_lot & ""
+                meldung = meldung & ""
             End Try
 
         Else
-            return_to_lot = return_to_lot & ""
+            meldung = meldung & ""
 
             tbSSLPort.Text = ""
             tbSSLPort.Text = ""
@@ -568,7 +568,7 @@ Public Class Dialog2
         ' The SSL and SSH ports must differ. A clash undoes the lock even after a successful
         ' conversion.
         If tbSshPort.Text = tbSSLPort.Text Then
-            return_to_lot = return_to_lot & ""
+            meldung = meldung & ""
 
             tbSSLPort.Text = ""
 
@@ -576,7 +576,7 @@ Public Class Dialog2
 
         End If
 
-        SSL_abfrage = return_to_lot
+        SSL_abfrage = meldung
 
     End Function
 
@@ -587,8 +587,8 @@ Public Class Dialog2
     ''' </summary>
     Public Function FQDN_Abfrage() As String
         Dim FQDN_returnvalue As String = ""
-        Dim save_disk_path As String
-        Dim calc_exist_dir As Boolean
+        Dim ip_adresse As String
+        Dim erreichbar As Boolean
 
         If tbVollQualiDn.Text = "" Or tbVollQualiDn.Text = "" Then
             tbVollQualiDn.Text = ""
@@ -596,19 +596,19 @@ Public Class Dialog2
 
         Else
             Try
-                save_disk_path = dnsIp(tbVollQualiDn.Text)
+                ip_adresse = dnsIp(tbVollQualiDn.Text)
                 Try
                     ' dnsIp never throws, because it returns an empty string on any failure. Ping
                     ' errors land in the inner Catch and leave the field editable.
-                    calc_exist_dir = My.Computer.Network.Ping(save_disk_path)
+                    erreichbar = My.Computer.Network.Ping(ip_adresse)
 
-                    If calc_exist_dir Then
+                    If erreichbar Then
                         tbVollQualiDn.BackColor = Color.White
 
                         tbVollQualiDn.Enabled = False
 
-                        FQDN_returnvalue = FQDN_returnvalue & "" & save_disk_path & ""
-                        tbIp.Text = save_disk_path
+                        FQDN_returnvalue = FQDN_returnvalue & "" & ip_adresse & ""
+                        tbIp.Text = ip_adresse
                         lbDomainTdl.Text = "" & tbVollQualiDn.Text
 
                     Else
@@ -630,41 +630,41 @@ Public Class Dialog2
     ''' Every accepting branch disables the field, which is what cmdPrüfen reads as success.
     ''' </summary>
     Public Function PHPDatei_Abfrage() As String
-        Dim db_name As String
+        Dim datei_name As String
         Dim PHP_String As String = ""
 
-        db_name = tbPHPDateiName.Text
+        datei_name = tbPHPDateiName.Text
         Dim zahl As Integer
 
-        If db_name.Contains("") Or db_name = "" Then
-            If db_name = "" Then
+        If datei_name.Contains("") Or datei_name = "" Then
+            If datei_name = "" Then
                 tbPHPDateiName.Text = ""
                 PHP_String = PHP_String & ""
             Else
                 PHP_String = PHP_String & ""
                 tbPHPDateiName.Text = ""
             End If
-        ElseIf db_name.Contains("") Or db_name.Contains("") Then
-            If db_name.Contains("") Then
+        ElseIf datei_name.Contains("") Or datei_name.Contains("") Then
+            If datei_name.Contains("") Then
                 zahl = 0
-                zahl = InStr(db_name, "")
-                db_name = Mid(db_name, 1, zahl)
-                db_name = db_name & ""
-                tbPHPDateiName.Text = db_name
+                zahl = InStr(datei_name, "")
+                datei_name = Mid(datei_name, 1, zahl)
+                datei_name = datei_name & ""
+                tbPHPDateiName.Text = datei_name
             End If
             tbPHPDateiName.BackColor = Color.White
 
             tbPHPDateiName.Enabled = False
 
-        ElseIf db_name.Contains("") = False Then
-            db_name = db_name & ""
-            tbPHPDateiName.Text = db_name
+        ElseIf datei_name.Contains("") = False Then
+            datei_name = datei_name & ""
+            tbPHPDateiName.Text = datei_name
             tbPHPDateiName.BackColor = Color.White
             tbPHPDateiName.Enabled = False
         Else
-            db_name = Strings.Left(db_name, CInt(""))
-            db_name = db_name & ""
-            tbPHPDateiName.Text = db_name
+            datei_name = Strings.Left(datei_name, CInt(""))
+            datei_name = datei_name & ""
+            tbPHPDateiName.Text = datei_name
             tbPHPDateiName.BackColor = Color.White
             tbPHPDateiName.Enabled = False
         End If
@@ -678,16 +678,16 @@ Public Class Dialog2
     ''' caption makes a click unlock them and restore that caption.
     ''' </summary>
     Private Sub cmdPrüfen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdPrüfen.Click
-        Dim real_pos_to_read As Integer
+        Dim treffer As Integer
         Dim message_ok As String
         Dim fqdn_string As String
         Dim php_string As String
         Dim ssl_string As String
 
         If cmdPrüfen.Text = "Open Webserver" Then
-            real_pos_to_read = domain_prüfen()
+            treffer = domain_prüfen()
             ' The check proceeds only when domain_prüfen counts exactly two matches in the domain.
-            If real_pos_to_read = 2 Then
+            If treffer = 2 Then
                 message_ok = ""
                 ssl_string = SSL_abfrage()
                 If ssl_string = "" Then
@@ -782,14 +782,14 @@ Public Class Dialog2
     End Sub
 
     Private Sub ComboBox1_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox1.Leave
-        Dim found_to_sekect As String = ComboBox1.Text
+        Dim eingabe As String = ComboBox1.Text
         ' Only the first two characters, trimmed, are looked up. That matches the ComboBox
         ' MaxLength of 2 set in the designer.
-        found_to_sekect = Mid(found_to_sekect, 1, 2)
-        found_to_sekect = Trim(found_to_sekect)
+        eingabe = Mid(eingabe, 1, 2)
+        eingabe = Trim(eingabe)
 
-        If list_of_all_websites.Items.Contains(found_to_sekect) Then
-            ComboBox1.Text = found_to_sekect
+        If list_of_all_websites.Items.Contains(eingabe) Then
+            ComboBox1.Text = eingabe
         Else
             MsgBox("This instancename is already taken. But the instance ID not! Please chose another Instance!", MsgBoxStyle.YesNo)
             ComboBox1.Text = ""
@@ -805,18 +805,16 @@ Public Class Dialog2
 
         domain_prüfen = 0
         Dim zahl As Integer = -1
-        Dim database_updown As Boolean
+        Dim gefunden As Boolean
 
         Do
             zahl = webserver_domain.IndexOf("", zahl + 1)
 
-            database_updown = (zahl < 0) = False
-            If database_updown = True Then
+            gefunden = (zahl < 0) = False
+            If gefunden = True Then
                 domain_prüfen = domain_prüfen + 1
             End If
-
-            database_updown = (zahl < 0) = False
-        Loop Until database_updown = False
+        Loop Until gefunden = False
 
     End Function
 
