@@ -16,7 +16,7 @@ Friend NotInheritable Class DockingPaneStream
 
 #Region "TypeManager"
 
-    Friend Shared Function ToggleEditor(offset As Integer) As Integer
+    Friend Shared Function GetInt32(offset As Integer) As Integer
         Return SymbolTable.ToggleEditor(nextOptions, offset)
     End Function
 
